@@ -55,6 +55,8 @@ Public Class FrmMainTests
         End Using
     End Sub
 
+    ' Under Mono, Application.Exit ends every later modal loop at once; xunit's fixed order runs
+    ' this test last.
     <Fact>
     Public Sub EsciClosesTheWindow()
         Dim form As New frmMain
