@@ -64,7 +64,11 @@ Public Class frmMain
             ' Call Recursive function
             contFind = 0 : contComp = 0
             totalStartSize = 0 : totalEndSize = 0
-            CompactCartella(testo, cbSubFolder.Checked)
+            Try
+                CompactCartella(testo, cbSubFolder.Checked)
+            Catch ex As Exception
+                MessageBox.Show(ex.Message, My.Resources.msgTitleError)
+            End Try
             ' Freed space goes negative if the files grew in total.
             SetStatus(String.Format(My.Resources.statusResults, contFind, contComp, KbFormat(totalStartSize - totalEndSize)))
             ' After Wait Cursor
@@ -103,6 +107,7 @@ Public Class frmMain
                     My.Computer.FileSystem.MoveFile(strFile & "_temp", strFile, True)
                 Catch ex As Exception
                     MessageBox.Show(ex.Message, My.Resources.msgTitleError)
+                    If My.Computer.FileSystem.FileExists(strFile & "_temp") Then My.Computer.FileSystem.DeleteFile(strFile & "_temp")
                 End Try
                 ' This runs even after a failure, so a failed file reports equal sizes and adds
                 ' nothing to the freed space.
@@ -139,7 +144,12 @@ Public Class frmMain
 
         If recursively Then
             For Each cart As String In My.Computer.FileSystem.GetDirectories(cartella)
-                CompactCartella(cart, recursively)
+                ' A subfolder that can't be read is reported and skipped.
+                Try
+                    CompactCartella(cart, recursively)
+                Catch ex As Exception
+                    MessageBox.Show(ex.Message, My.Resources.msgTitleError)
+                End Try
             Next
         End If
     End Sub

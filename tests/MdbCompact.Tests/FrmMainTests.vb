@@ -5,6 +5,28 @@ Public Class FrmMainTests
         Return CType(form.Controls.Find(name, True)(0), T)
     End Function
 
+    ' Runs the action while a timer closes every other window that opens, and returns the titles
+    ' and captions of those windows.
+    Private Shared Function Answering(ByVal form As Form, ByVal action As Action) As List(Of String)
+        Dim texts As New List(Of String)
+        Using timer As New Timer With {.Interval = 200}
+            AddHandler timer.Tick, Sub()
+                                       Dim box = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f IsNot form AndAlso f.Visible)
+                                       If box Is Nothing Then Return
+                                       texts.Add(box.Text)
+                                       texts.AddRange(box.Controls.Cast(Of Control).Select(Function(c) c.Text))
+                                       box.Close()
+                                   End Sub
+            timer.Start()
+            action()
+        End Using
+        Return texts
+    End Function
+
+    ' Root reads every folder, so the unreadable-folder case takes nobody's file rights on its thread.
+    Private Declare Function setfsuid Lib "libc" (ByVal user As Integer) As Integer
+    Private Declare Function chmod Lib "libc" (ByVal path As String, ByVal mode As Integer) As Integer
+
     <Fact>
     Public Sub StartShowsItalianCaptionsStatusAndTitle()
         Using form As New frmMain
@@ -39,17 +61,7 @@ Public Class FrmMainTests
             form.Show()
             Dim dialog = CType(GetType(frmMain).GetProperty("fbd", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(form), FolderBrowserDialog)
             dialog.SelectedPath = Path.GetTempPath()
-            Dim texts As New List(Of String)
-            Dim timer As New Timer With {.Interval = 200}
-            AddHandler timer.Tick, Sub()
-                                       Dim box = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f IsNot form)
-                                       If box Is Nothing Then Return
-                                       timer.Stop()
-                                       texts.AddRange(box.Controls.Cast(Of Control).Select(Function(c) c.Text))
-                                       box.Close()
-                                   End Sub
-            timer.Start()
-            Find(Of Button)(form, "btnSfoglia").PerformClick()
+            Dim texts = Answering(form, Sub() Find(Of Button)(form, "btnSfoglia").PerformClick())
             Assert.Contains("Seleziona una cartella", texts)
             Assert.Equal(Path.GetTempPath(), Find(Of TextBox)(form, "txtCartella").Text)
         End Using
@@ -110,6 +122,19 @@ Public Class FrmMainTests
                 Assert.Equal({$"{a} 16 8 True", $"{b} 8 8 False", $"{c} 10 4 True"}, Compact(form, folder, True))
                 Assert.Equal("File trovati: 3; File compattati: 2; Spazio liberato: 14", status.Text)
                 Assert.Equal({8192L, 8192L, 4096L}, {a, b, c}.Select(Function(f) New FileInfo(f).Length))
+
+                ' A subfolder that can't be read is reported in a box titled Errore and skipped.
+                Dim locked = Directory.CreateDirectory(Path.Combine(folder, "locked")).FullName
+                chmod(locked, 0) : chmod(folder, &O777) : chmod(Path.Combine(folder, "sub"), &O777)
+                Dim user = setfsuid(65534)
+                Try
+                    Dim rows As String() = Nothing
+                    Assert.Contains("Errore", Answering(form, Sub() rows = Compact(form, folder, True)))
+                    Assert.Equal({$"{a} 8 8 False", $"{b} 8 8 False", $"{c} 4 4 False"}, rows)
+                    Assert.Equal("File trovati: 3; File compattati: 0; Spazio liberato: 0", status.Text)
+                Finally
+                    setfsuid(user)
+                End Try
             End Using
         Finally
             Directory.Delete(folder, True)
