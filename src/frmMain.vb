@@ -101,8 +101,8 @@ Public Class frmMain
                 Try
                     Dim je As New JetEngine
                     ' Jet writes the compacted copy to a separate file, which then replaces the
-                    ' original with overwrite on. If compaction throws, the shown code never
-                    ' touches the original.
+                    ' original with overwrite on. If compaction throws, the original is left
+                    ' untouched.
                     je.CompactDatabase(strFileConn & strFile, strFileConn & strFile & "_temp")
                     My.Computer.FileSystem.MoveFile(strFile & "_temp", strFile, True)
                 Catch ex As Exception
